@@ -149,7 +149,7 @@ Public Class Form1
                 If arrAvailableResources.Length = 1 AndAlso _
                     Not arrAvailableResources(0).Contains("en-GB") Then
                     Dim strEnglishResources(1) As String
-                    strEnglishResources(0) = "\resource.en-GB.resources"
+                    strEnglishResources(0) = Path.DirectorySeparatorChar & "resource.en-GB.resources"
                     strEnglishResources(1) = arrAvailableResources(0)
                     arrAvailableResources = strEnglishResources
                 End If
@@ -182,7 +182,7 @@ Public Class Form1
                             strAvailableResource = strAvailableResource.Replace _
                                                 (".resources", "")
                             strAvailableResource = strAvailableResource.Replace _
-                                                ("\resource.", "")
+                                                (Path.DirectorySeparatorChar & "resource.", "")
                             ' The CultureInfo constructor throws on a name it does not recognise,
                             ' which ends the whole block in the empty Catch before the dialog is
                             ' shown.
@@ -216,7 +216,7 @@ Public Class Form1
                             strCulture = strCulture.Replace _
                                                 (".resources", "")
                             strCulture = strCulture.Replace _
-                                                ("\resource.", "")
+                                                (Path.DirectorySeparatorChar & "resource.", "")
                         Else
                             strCulture = "en-GB"
                         End If
@@ -237,7 +237,9 @@ Public Class Form1
         GlobalizeApp()
         ApplyOwnResourcesToControls()
         ' Applies the colour fields and then fits font sizes to the text just loaded, so it has to
-        ' follow the localized text assignment.
+        ' follow the localized text assignment. Its measuring gives every control a window, so the
+        ' form's own window is made first for them to sit in.
+        CreateHandle()
         AppearanceFunc()
 
         ' Double buffering cuts flicker while handlers toggle dozens of controls' visibility and
@@ -247,6 +249,27 @@ Public Class Form1
         ' Load is wired here rather than with a Handles clause, so the handler runs only for forms
         ' built through this constructor.
         AddHandler Me.Load, AddressOf Form1_Load
+    End Sub
+
+    ''' <summary>
+    ''' Runs once the form is built: reads the launcher's arguments, fills the pages, shows the start
+    ''' screen and then offers to resume an unfinished session, showing its page when the user agrees.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        ParseCommandLineArgs()
+        ' Form1_StartTraining rebuilds employeeDetails from the text boxes.
+        txtName.Text = employeeDetails.Name
+        txtUserDefaultLocation = txtUserInput.Location
+        txtUserDefaultSize = txtUserInput.Size
+
+        TrainingMaterial.Init()
+        picLogo.Image = New Bitmap(Me.GetType, TrainingMaterial.logoImage)
+        LinkLabel1.Links(0).LinkData = "http://www.DorneZa.example"
+        LinkLabel2.Links(0).LinkData = "http://www.DorneZa.example"
+
+        Form1_OfferTraining()
+        ReadInTrainingData()
+        If resumeTraining Then Form1_StartTraining()
     End Sub
 
     ''' <summary>
@@ -457,11 +480,11 @@ skip:
         'the training record, the last page and final page viewed (to draw the progress bar) and each of the reports
 
         If (Not recordFlag And whichPage > 0) Then
-            ' The state file lives under the roaming application data folder. If the State folder
-            ' is missing, the StreamWriter constructor throws and the empty Catch drops it, so no
-            ' resume data is written.
+            ' The state file lives under the roaming application data folder; its State folder is
+            ' made first when it is missing.
             Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\\DorneZa\\State\\trainingstate.txt"
             Try
+                Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
                 ' This StreamWriter constructor overwrites any earlier state file rather than
                 ' appending to it.
                 Using sw As StreamWriter = New StreamWriter(path)
