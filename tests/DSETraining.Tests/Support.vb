@@ -32,6 +32,8 @@ Friend Module Ui
         Dim failure As Exception = Nothing
         Dim th As New Threading.Thread(Sub()
                                            Try
+                                               GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance) _
+                                                   .SetValue(Global.DSETraining.My.MyProject.Application, New ReadOnlyCollection(Of String)(launcherArgs))
                                                body()
                                            Catch ex As Exception
                                                failure = ex
@@ -46,7 +48,7 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' No saved language, no translations, no resume file and no launcher arguments.
+    ''' No saved language, no translations, no DorneZa state folder and no launcher arguments.
     ''' </summary>
     Public Sub Fresh()
         Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\DorneZa\DSETraining", False)
@@ -54,16 +56,19 @@ Friend Module Ui
         For Each strFile In Directory.GetFiles(ResourcesPath)
             File.Delete(strFile)
         Next
-        If File.Exists(StatePath) Then File.Delete(StatePath)
+        Dim strStateRoot = Path.GetDirectoryName(Path.GetDirectoryName(StatePath))
+        If Directory.Exists(strStateRoot) Then Directory.Delete(strStateRoot, True)
         SetLauncherArgs()
     End Sub
 
+    Private launcherArgs() As String = {}
+
     ''' <summary>
-    ''' The arguments My.Application hands on, as the launcher passes them to the exe.
+    ''' The arguments that My.Application hands on in the next RunOnUi, as the launcher passes them
+    ''' to the exe.
     ''' </summary>
     Public Sub SetLauncherArgs(ByVal ParamArray args() As String)
-        GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance) _
-            .SetValue(Global.DSETraining.My.MyProject.Application, New ReadOnlyCollection(Of String)(args))
+        launcherArgs = args
     End Sub
 
     ''' <summary>
@@ -119,7 +124,8 @@ End Module
 
 ''' <summary>
 ''' Answers, in turn, the modal dialogs the program opens on this thread: each answer picks a list
-''' row or types a file name when given, then clicks the button with that caption.
+''' row or types a file name when given, then clicks the button with that caption. A dialog left
+''' over is closed, so that a test fails rather than waits.
 ''' </summary>
 Friend Class DialogAnswerer
     Implements IDisposable
@@ -148,9 +154,13 @@ Friend Class DialogAnswerer
 
     Private Sub tmrLook_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrLook.Tick
         For Each dlg In Application.OpenForms.Cast(Of Form).ToArray()
-            If Not dlg.Modal OrElse lstDone.Contains(dlg) OrElse queAnswers.Count = 0 Then Continue For
+            If Not dlg.Modal OrElse lstDone.Contains(dlg) Then Continue For
             lstDone.Add(dlg)
             Captions.Add(dlg.Text)
+            If queAnswers.Count = 0 Then
+                dlg.Close()
+                Continue For
+            End If
             Dim answer = queAnswers.Dequeue()
             Dim ctls = AllControls(dlg)
             Dim lst = ctls.OfType(Of ListBox).FirstOrDefault()
