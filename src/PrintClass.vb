@@ -32,8 +32,12 @@ Public Class PrintClass
         MyBase.OnPrintPage(e)
         Dim intChars As Integer, intLines As Integer
         Dim strRest As String = strText.Substring(intCharFrom)
-        Dim fmtPage As New StringFormat(StringFormatFlags.LineLimit)
-        Dim rectPage As New RectangleF(e.MarginBounds.Left, e.MarginBounds.Top, e.MarginBounds.Width, e.MarginBounds.Height)
+        Dim fmtPage As New StringFormat(StringFormatFlags.LineLimit Or StringFormatFlags.NoClip)
+        ' The page is laid out in points, the unit the font is given in; the margins come in
+        ' hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim rectPage As New RectangleF(e.MarginBounds.Left * 0.72F, e.MarginBounds.Top * 0.72F, _
+                                       e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
 
         e.Graphics.MeasureString(strRest, Font, rectPage.Size, fmtPage, intChars, intLines)
         e.Graphics.DrawString(strRest.Substring(0, intChars), Font, Brushes.Black, rectPage, fmtPage)
