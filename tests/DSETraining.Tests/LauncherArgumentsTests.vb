@@ -24,21 +24,20 @@ Public Class LauncherArgumentsTests
                     AssertColour(255, 200, 0, f.lblTitle.ForeColor)
                     AssertColour(255, 255, 0, f.btnCompleteTraining.ForeColor)
                     AssertColour(200, 0, 0, f.btnCompleteTraining.BackColor)
+                    AssertColour(128, 128, 128, f.TextFColorGrey)
                     f.btnCompleteTraining.PerformClick()
                     Assert.Equal("Ann Smith", f.employeeDetails.Name)
                     f.recordFlag = True
                 End Sub)
     End Sub
 
-    <Theory>
-    <InlineData("255 255 255", 128, 128, 128)>
-    <InlineData("60 100 150", 120, 200, 255)>
-    Public Sub DimmedTextIsHalvedForLightTextAndDoubledForDark(ByVal strText As String, ByVal r As Integer, ByVal g As Integer, ByVal b As Integer)
+    <Fact>
+    Public Sub DarkTextIsDimmedByDoubling()
         Fresh()
-        SetLauncherArgs(Args("Ann Smith", strText & Navy.Substring(11)))
+        SetLauncherArgs(Args("Ann Smith", "60 100 150" & Navy.Substring(11)))
         RunOnUi(Sub()
                     Dim f = StartProgram()
-                    AssertColour(r, g, b, f.TextFColorGrey)
+                    AssertColour(120, 200, 255, f.TextFColorGrey)
                 End Sub)
     End Sub
 

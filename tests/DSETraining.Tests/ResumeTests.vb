@@ -88,6 +88,7 @@ Public Class ResumeTests
                     End Using
                     Assert.False(f.IsDisposed)
                     Assert.True(f.Visible)
+                    Assert.True(File.Exists(StatePath))
                     Assert.Equal("Causes of Health Problems", f.lblTitle.Text)
                     f.recordFlag = True
                 End Sub)
