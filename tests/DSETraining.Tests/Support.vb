@@ -26,7 +26,8 @@ Friend Module Ui
     End Property
 
     ''' <summary>
-    ''' Runs body on a window thread of its own and hands back what it threw.
+    ''' Runs body on a window thread of its own and hands back what it threw. My.Application is
+    ''' one per thread, so the launcher's arguments are handed to it there.
     ''' </summary>
     Public Sub RunOnUi(ByVal body As Action)
         Dim failure As Exception = Nothing
