@@ -34,9 +34,6 @@ Public Class LanguageForm
         Me.ClientSize = New System.Drawing.Size(284, 196)
         Me.Controls.Add(Me.ListBox1)
         Me.Controls.Add(Me.btnOK)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
         Me.Name = "LanguageForm"
         Me.Text = "Language"
         Me.ResumeLayout(False)

@@ -19,11 +19,6 @@ Public Class PrintClass
         Me.strText = strText
     End Sub
 
-    Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
-        MyBase.OnBeginPrint(e)
-        intCharFrom = 0
-    End Sub
-
     ''' <summary>
     ''' Draws as many whole lines as fit inside the margins and asks for another page while text
     ''' is left.
