@@ -118,9 +118,9 @@ Public Class Form1
         strCulture = RegistryAccess.GetStringRegistryValue("Language", "default")
 
 
-        ' Any failure in this block is swallowed by the empty Catch: a missing resources folder,
-        ' an unknown culture name, or a failed registry write. Startup then carries on with
-        ' whatever strCulture holds.
+        ' Any failure in this block ends in the Catch: a missing resources folder, an unknown
+        ' culture name, or a failed registry write. Startup then carries on with whatever
+        ' strCulture holds, or with English when no choice had been made yet.
         Try
             ' GetFiles returns full paths, for example the folder path followed by
             ' \resource.de-DE.resources. Later steps strip the folder, the prefix and the
@@ -184,8 +184,7 @@ Public Class Form1
                             strAvailableResource = strAvailableResource.Replace _
                                                 (Path.DirectorySeparatorChar & "resource.", "")
                             ' The CultureInfo constructor throws on a name it does not recognise,
-                            ' which ends the whole block in the empty Catch before the dialog is
-                            ' shown.
+                            ' which ends the whole block in the Catch before the dialog is shown.
                             Dim lngCulture As New System.Globalization.CultureInfo( _
                                                 strAvailableResource)
                             ' Items are added in file order, so a list index equals the index into
@@ -229,6 +228,7 @@ Public Class Form1
 
             End If
         Catch
+            If strCulture.Contains("default") Then strCulture = "en-GB"
         End Try
 
 
@@ -606,10 +606,9 @@ skip:
                                 ' empty If branch just skips that final Nothing.
                                 If strPageIn Is Nothing Then
                                 Else
-                                    ' An empty line would make strPageIn(0) throw, ending in the
-                                    ' Catch message after part of the state has already been
-                                    ' restored.
-                                    If strPageIn(0) = "#" Then
+                                    ' An empty line, such as a blank line typed in a comment, is a
+                                    ' continuation line like any other.
+                                    If strPageIn.StartsWith("#") Then
                                         'increment to next page
                                         intPageLoop = intPageLoop + 1
                                         ' A continuation line before any '#' line would index page
@@ -740,11 +739,12 @@ skip:
         btnComputerTraining.Visible = False
         btnHabitsTraining.Visible = False
 
-        'Reset the training pages to "-1" - not yet viewed
+        'Reset the training pages to "-1" - not yet viewed, and clear their reports
         For intLoop = 0 To 100
             ' Every slot is set to -1 so a shorter path still ends cleanly: after environment
             ' training fills slots 0 to 3, slot 4 reads -1 and the report follows page 7.
             trainingPath(intLoop) = -1
+            TrainingMaterial.TrainingPages(intLoop).BossReport = ""
         Next intLoop
 
         whichPage = 0
@@ -1028,10 +1028,12 @@ skip:
             ' Looks up the localized heading in the report text and moves the caret to where it is
             ' found, as the start point for the bold font.
             txtReport.SelectionStart = txtReport.Find(rma.MyGetString("0511", "Issues recorded on:"))
-            If txtReport.SelectionStart > 0 Then
+            If txtReport.SelectionStart >= 0 Then
                 txtReport.SelectionFont = fonBold
-                txtReport.SelectionStart = txtReport.Find(employeeDetails.Display)
-                txtReport.SelectionFont = fonBold
+                ' Find throws under Mono when given no text, as when no name was entered.
+                If employeeDetails.Display.Length > 0 AndAlso txtReport.Find(employeeDetails.Display) >= 0 Then
+                    txtReport.SelectionFont = fonBold
+                End If
             End If
 
 
@@ -2744,8 +2746,10 @@ finished:
                             intFontPass = testFontsizeEach
                         End If
                     End If
+                    testFont.Dispose()
 
                 Next testFontsizeEach
+                grLocalLabel.Dispose()
                 testFontsize(intLoop2) = intFontPass
 
             Next intLoop2

@@ -475,7 +475,7 @@ Module TrainingMaterial
         TrainingPages(PN).Questions(0).QText = Form1.rma.MyGetString("0088", "Is your screen at the correct distance away, and directly in front of you?")
         TrainingPages(PN).Questions(0).ButtonText(0) = "+" & Form1.rma.MyGetString("yesbutton", "Yes")
         TrainingPages(PN).Questions(0).ButtonText(1) = "-" & Form1.rma.MyGetString("nobutton", "No")
-        TrainingPages(PN).Questions(0).StorageText(1) = "-" & Form1.rma.MyGetString("0089", "Your screen is not set-up in the correct position.  Having the screen at an angle can cause twisting of the trunk, whilst having a screen too close can contribute to visual fatigue and headaches.  Having a screen too far away can encourage leaning forwards and so-called 'vulture-necking'")
+        TrainingPages(PN).Questions(0).StorageText(1) = "-" & Form1.rma.MyGetString("0089", "Your screen is not set-up in the correct position.  Having the screen at an angle can cause twisting of the trunk, whilst having a screen too close can contribute to visual fatigue and headaches.  Having a screen too far away can encourage leaning forwards and so-called 'vulture-necking'.  ")
         ' GoNextQ(1) sends a "No" answer on to the comment question 1. Yes ends the page's
         ' questions with nothing stored.
         TrainingPages(PN).Questions(0).GoNextQ(1) = True
@@ -774,7 +774,7 @@ Module TrainingMaterial
         TrainingPages(PN).Questions(2).StorageText(0) = "-" & Form1.rma.MyGetString("0160", "every time you use your computer. ")
         TrainingPages(PN).Questions(2).StorageText(1) = "-" & Form1.rma.MyGetString("0161", "most times you use your computer. ")
         TrainingPages(PN).Questions(2).StorageText(2) = "-" & Form1.rma.MyGetString("0162", "occasionally when you use your computer. ")
-        TrainingPages(PN).Questions(2).StorageText(3) = "-" & Form1.rma.MyGetString("0163", "rarely when they you use your computer. ")
+        TrainingPages(PN).Questions(2).StorageText(3) = "-" & Form1.rma.MyGetString("0163", "rarely when you use your computer. ")
         ' All four frequency answers are marked, so the comment question 3 is reached on every
         ' path through the Yes answer.
         TrainingPages(PN).Questions(2).GoNextQ(0) = True

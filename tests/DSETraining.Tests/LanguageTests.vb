@@ -42,9 +42,10 @@ Public Class LanguageTests
                 End Sub)
     End Sub
 
-    <Fact>
-    Public Sub WithoutTranslationsEnglishIsChosenAndSaved()
-        Fresh()
+    ''' <summary>
+    ''' Starts the program and checks that it asks nothing and runs in English.
+    ''' </summary>
+    Private Shared Sub StartsInEnglishWithoutAsking()
         RunOnUi(Sub()
                     Using dlg As New DialogAnswerer()
                         Dim f = StartProgram()
@@ -53,7 +54,22 @@ Public Class LanguageTests
                         Assert.Equal("en-GB", Threading.Thread.CurrentThread.CurrentUICulture.Name)
                     End Using
                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutTranslationsEnglishIsChosenAndSaved()
+        Fresh()
+        StartsInEnglishWithoutAsking()
         Assert.Equal("en-GB", RegistryAccess.GetStringRegistryValue("Language", "default"))
+    End Sub
+
+    <Fact>
+    Public Sub AFileNamedForNoCultureStartsInEnglish()
+        Fresh()
+        Using rw As New ResourceWriter(Path.Combine(ResourcesPath, "resource.english.resources"))
+            rw.AddResource("0506", "Advice")
+        End Using
+        StartsInEnglishWithoutAsking()
     End Sub
 
 End Class

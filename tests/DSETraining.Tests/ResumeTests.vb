@@ -63,6 +63,41 @@ Public Class ResumeTests
     End Sub
 
     <Fact>
+    Public Sub ReturningToTheMenuLeavesNoEarlierIssueInTheSavedSession()
+        Fresh()
+        RunOnUi(Sub()
+                    Dim f = StartProgram()
+                    f.btnCompleteTraining.PerformClick()
+                    AnswerPages(f, TrainingTests.TwoIssues, stopAtPage:=6)
+                    Using dlg As New DialogAnswerer("Yes", "Yes")
+                        f.btnReturnMainMenu.Show()
+                        f.btnReturnMainMenu.PerformClick()
+                        f.btnCompleteTraining.PerformClick()
+                        AnswerPages(f, New Dictionary(Of String, String), stopAtPage:=2)
+                        f.Close()
+                        Assert.Equal({"Return", Quit}, dlg.Captions)
+                    End Using
+                End Sub)
+        Assert.Equal({"Get started", "2", "0", "22"}, File.ReadAllLines(StatePath).Skip(4))
+    End Sub
+
+    <Fact>
+    Public Sub ACommentWithABlankLineStillResumes()
+        Fresh()
+        WriteState("1 January 2026", "Ann Smith", "", "", "Get started", "7", "0", "22", "#-Chair too low", "User comment:Broken", "", "Reported")
+        RunOnUi(Sub()
+                    Using dlg As New DialogAnswerer("Yes")
+                        Dim f = StartProgram()
+                        Assert.Equal({ResumeQuestion}, dlg.Captions)
+                        Assert.True(f.resumeTraining)
+                        Assert.Equal("Good Posture", f.lblTitle.Text)
+                        Assert.Equal("-Chair too lowUser comment:BrokenReported", TrainingMaterial.TrainingPages(0).BossReport)
+                        f.recordFlag = True
+                    End Using
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TruncatedSessionFileGivesTheApology()
         Fresh()
         WriteState("1 January 2026", "Ann Smith", "", "", "Get started")
