@@ -2410,18 +2410,16 @@ finished:
     Private Sub btnSubmitRecord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmitRecord.Click
 
         'Turn the report into a string that can be added to an email
-        Dim strTransNumber As String, strBody As String, strLineSplit() As String, intLoop1 As Integer, arrBreaks() As Char
+        Dim strBody As String, strLineSplit() As String, intLoop1 As Integer, arrBreaks() As Char
 
         Dim strQuery As String
-
-        strTransNumber = txtReport.Text.ToString()
 
         'Get rid of carriage returns for mailto, replace with %0A%0a
         arrBreaks = CType(vbCrLf, Char())
         ' Splitting on both CR and LF leaves an empty element between each pair. For example,
         ' heading, CRLF, rule gives the heading at 0, an empty string at 1 and the rule at 2.
         ' Starting the loop at 2 therefore drops only the heading line.
-        strLineSplit = strTransNumber.Split(arrBreaks)
+        strLineSplit = txtReport.Text.Split(arrBreaks)
 
         'Clear the body text
         strBody = ""
@@ -2571,13 +2569,9 @@ finished:
         'Try the easy way first!  Another page viewed advice needed to perfect this printout BUT tried and tested code is 
         'good if you're in a rush...
 
-        Dim theReport As String
-
-        theReport = txtReport.Text.ToString()
-
         Try
 
-            Dim aPrintClass As New PrintClass(theReport)
+            Dim aPrintClass As New PrintClass(txtReport.Text)
 
             ' The font is set before Print so the printout uses Verdana 11 rather than the
             ' on-screen report font.
