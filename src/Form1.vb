@@ -539,7 +539,7 @@ skip:
         'Routine to read training state out of file
 
         Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & _
-            "\\DorneZa\\State\\trainingstate.txt", strDate As String, strFileContents As String
+            "\\DorneZa\\State\\trainingstate.txt", strDate As String, strMessage As String
         Dim intPageLoop As Integer, strPageIn As String, intFirstPage As Integer, intFinalPage As Integer
 
         'trainingstate.txt will contain the user name, the trainingselected, the current year and month for 
@@ -565,10 +565,10 @@ skip:
 
                     'ask if user wants to resume or start again
 
-                    strFileContents = rma.MyGetString("0481", "Last time you ran this software, on") & " " & strDate & ", " & rma.MyGetString("0482", "you partially completed this advice package.  Would you like to continue where you left off, or start from scratch?  Click Yes to continue, or No to start the training package from the beginning")
+                    strMessage = rma.MyGetString("0481", "Last time you ran this software, on") & " " & strDate & ", " & rma.MyGetString("0482", "you partially completed this advice package.  Would you like to continue where you left off, or start from scratch?  Click Yes to continue, or No to start the training package from the beginning")
                     ' The date shown is the long date string saved at close time, so it appears in
                     ' the culture that was active when the file was written.
-                    btnDialog = MessageBox.Show(strFileContents, rma.MyGetString("0485", "Resume earlier training session?"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                    btnDialog = MessageBox.Show(strMessage, rma.MyGetString("0485", "Resume earlier training session?"), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                     Select Case btnDialog
                         Case DialogResult.Yes
                             'continue with partial training
