@@ -2669,51 +2669,51 @@ finished:
         'Then find the smallest text that sits within the button, text etc.
         'Use that size to say that size is ok and use it for all buttons
 
-        Dim strFontSizeList As New ArrayList
+        Dim FontSizeList As New ArrayList
         ' Builds the list of distinct font sizes among non-text-box controls; each size becomes
         ' one group, fitted together.
         For Each ctl In Me.Controls
             If Not TypeOf ctl Is RichTextBox And _
                 Not TypeOf ctl Is TextBox Then
-                If Not strFontSizeList.Contains(ctl.Font.Size) Then
-                    strFontSizeList.Add(ctl.Font.Size)
+                If Not FontSizeList.Contains(ctl.Font.Size) Then
+                    FontSizeList.Add(ctl.Font.Size)
                 End If
             End If
         Next
 
-        ' Parallel to strFontSizeList: slot n will hold the fitted size for the group whose
+        ' Parallel to FontSizeList: slot n will hold the fitted size for the group whose
         ' original size is at index n.
-        Dim FontTestList(strFontSizeList.Count - 1) As Single
+        Dim FontTestList(FontSizeList.Count - 1) As Single
 
-        'go through each font size in the strFontSizeList(intLoop)
+        'go through each font size in the FontSizeList(intLoop)
         intLoop = 0
         Dim intLoop2 As Integer
 
-        For intLoop = 0 To strFontSizeList.Count - 1
-            Dim lblFontTestList As New ArrayList
+        For intLoop = 0 To FontSizeList.Count - 1
+            Dim ctlFontTestList As New ArrayList
             For Each ctl In Me.Controls
-                If ctl.Font.Size = strFontSizeList(intLoop) And _
+                If ctl.Font.Size = FontSizeList(intLoop) And _
                     Not TypeOf ctl Is RichTextBox And _
                     Not TypeOf ctl Is TextBox Then
                     'selects buttons etc. only
-                    lblFontTestList.Add(ctl)
+                    ctlFontTestList.Add(ctl)
                 End If
             Next
             'so have the labels with the right font size...
 
-            Dim intFontPass As Single, ctlLocalLabel As Control, grLocalLabel As Graphics, paintRect As Rectangle, pe As PaintEventArgs
+            Dim sngFontPass As Single, ctlLocalLabel As Control, grLocalLabel As Graphics, paintRect As Rectangle, pe As PaintEventArgs
             ' Seeds the pass value with the group's original size. It is not reset per control, so
             ' a control where nothing fits inherits the previous control's result.
-            intFontPass = CSng(strFontSizeList(intLoop))
+            sngFontPass = CSng(FontSizeList(intLoop))
             'passed as base size
 
-            Dim testFontsize(lblFontTestList.Count - 1) As Single  'array of font sizes
+            Dim testFontsize(ctlFontTestList.Count - 1) As Single  'array of font sizes
             Dim testFont As Font, testFontsizeEach As Single
 
             'Loop through all of the labels in the array for one font size...
-            For intLoop2 = 0 To lblFontTestList.Count - 1
+            For intLoop2 = 0 To ctlFontTestList.Count - 1
                 'Test label
-                ctlLocalLabel = lblFontTestList(intLoop2)
+                ctlLocalLabel = ctlFontTestList(intLoop2)
                 ' Measurement uses each control's own graphics and display rectangle, so results
                 ' depend on the control's current size and screen resolution.
                 grLocalLabel = ctlLocalLabel.CreateGraphics
@@ -2723,7 +2723,7 @@ finished:
                 ' Tries sizes from 5 up to the original plus 5 in half-point steps; an original of
                 ' 10 tests 5, 5.5 and so on up to 15. Because the sizes rise, the last one that
                 ' fits wins.
-                For testFontsizeEach = 5 To strFontSizeList(intLoop) + 5 Step 0.5
+                For testFontsizeEach = 5 To FontSizeList(intLoop) + 5 Step 0.5
                     testFont = New Font(ctlLocalLabel.Font.FontFamily, testFontsizeEach, ctlLocalLabel.Font.Style)
 
                     If TypeOf ctlLocalLabel Is Button Then
@@ -2731,32 +2731,32 @@ finished:
                         ' 60% of the height. A 200 by 40 button wraps at 170 pixels and needs a
                         ' measured height under 24.
                         If pe.Graphics.MeasureString(ctlLocalLabel.Text, testFont, CInt(paintRect.Width * 0.85)).Height < paintRect.Height * 0.6 Then
-                            intFontPass = testFontsizeEach
+                            sngFontPass = testFontsizeEach
                         End If
                     Else
                         ' Other controls get a tighter margin: wrap at width minus 6, height under
                         ' the control's height minus 2.
                         If pe.Graphics.MeasureString(ctlLocalLabel.Text, testFont, paintRect.Width - 6).Height < paintRect.Height - 2 Then
-                            intFontPass = testFontsizeEach
+                            sngFontPass = testFontsizeEach
                         End If
                     End If
                     testFont.Dispose()
 
                 Next testFontsizeEach
                 grLocalLabel.Dispose()
-                testFontsize(intLoop2) = intFontPass
+                testFontsize(intLoop2) = sngFontPass
 
             Next intLoop2
             ' The group's size is the smallest of its controls' best fits, starting from a ceiling
             ' of 100, so every control sharing the original size gets text that fits.
-            intFontPass = 100
+            sngFontPass = 100
             For intLoop2 = 0 To testFontsize.Length - 1
                 'If old font size bigger than new then set font size to new/smaller font
-                If testFontsize(intLoop2) < intFontPass Then
-                    intFontPass = testFontsize(intLoop2)
+                If testFontsize(intLoop2) < sngFontPass Then
+                    sngFontPass = testFontsize(intLoop2)
                 End If
             Next
-            FontTestList(intLoop) = intFontPass
+            FontTestList(intLoop) = sngFontPass
 
         Next
 
@@ -2769,7 +2769,7 @@ finished:
                 ' Each control looks up its group by its current font size, before the new font
                 ' replaces it. Since the fitted sizes become the next call's originals, each run
                 ' starts from the previous result.
-                intLoop = strFontSizeList.IndexOf(ctl.Font.Size)
+                intLoop = FontSizeList.IndexOf(ctl.Font.Size)
                 ctl.Font = New Font(ctl.Font.FontFamily, FontTestList(intLoop), ctl.Font.Style)
             End If
 
