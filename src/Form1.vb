@@ -2686,7 +2686,6 @@ finished:
         Dim FontTestList(FontSizeList.Count - 1) As Single
 
         'go through each font size in the FontSizeList(intLoop)
-        intLoop = 0
         Dim intLoop2 As Integer
 
         For intLoop = 0 To FontSizeList.Count - 1
@@ -2701,10 +2700,10 @@ finished:
             Next
             'so have the labels with the right font size...
 
-            Dim sngFontPass As Single, ctlLocalLabel As Control, grLocalLabel As Graphics, paintRect As Rectangle, pe As PaintEventArgs
+            Dim sngFontPass As Single, ctlLocalLabel As Control, grLocalLabel As Graphics, paintRect As Rectangle
             ' Seeds the pass value with the group's original size. It is not reset per control, so
             ' a control where nothing fits inherits the previous control's result.
-            sngFontPass = CSng(FontSizeList(intLoop))
+            sngFontPass = FontSizeList(intLoop)
             'passed as base size
 
             Dim testFontsize(ctlFontTestList.Count - 1) As Single  'array of font sizes
@@ -2718,7 +2717,6 @@ finished:
                 ' depend on the control's current size and screen resolution.
                 grLocalLabel = ctlLocalLabel.CreateGraphics
                 paintRect = ctlLocalLabel.DisplayRectangle
-                pe = New PaintEventArgs(grLocalLabel, paintRect)
 
                 ' Tries sizes from 5 up to the original plus 5 in half-point steps; an original of
                 ' 10 tests 5, 5.5 and so on up to 15. Because the sizes rise, the last one that
@@ -2730,13 +2728,13 @@ finished:
                         ' Buttons leave margin: text wraps at 85% of the width and must stay under
                         ' 60% of the height. A 200 by 40 button wraps at 170 pixels and needs a
                         ' measured height under 24.
-                        If pe.Graphics.MeasureString(ctlLocalLabel.Text, testFont, CInt(paintRect.Width * 0.85)).Height < paintRect.Height * 0.6 Then
+                        If grLocalLabel.MeasureString(ctlLocalLabel.Text, testFont, CInt(paintRect.Width * 0.85)).Height < paintRect.Height * 0.6 Then
                             sngFontPass = testFontsizeEach
                         End If
                     Else
                         ' Other controls get a tighter margin: wrap at width minus 6, height under
                         ' the control's height minus 2.
-                        If pe.Graphics.MeasureString(ctlLocalLabel.Text, testFont, paintRect.Width - 6).Height < paintRect.Height - 2 Then
+                        If grLocalLabel.MeasureString(ctlLocalLabel.Text, testFont, paintRect.Width - 6).Height < paintRect.Height - 2 Then
                             sngFontPass = testFontsizeEach
                         End If
                     End If
