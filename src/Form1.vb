@@ -482,7 +482,7 @@ skip:
         If (Not recordFlag And whichPage > 0) Then
             ' The state file lives under the roaming application data folder; its State folder is
             ' made first when it is missing.
-            Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\\DorneZa\\State\\trainingstate.txt"
+            Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\DorneZa\State\trainingstate.txt"
             Try
                 Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
                 ' This StreamWriter constructor overwrites any earlier state file rather than
@@ -539,7 +539,7 @@ skip:
         'Routine to read training state out of file
 
         Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & _
-            "\\DorneZa\\State\\trainingstate.txt", strDate As String, strMessage As String
+            "\DorneZa\State\trainingstate.txt", strDate As String, strMessage As String
         Dim intPageLoop As Integer, strPageIn As String, intFirstPage As Integer, intFinalPage As Integer
 
         'trainingstate.txt will contain the user name, the trainingselected, the current year and month for 
@@ -2548,7 +2548,7 @@ finished:
     Private Sub DeletePartialDataFile()
         'delete the file
         Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & _
-            "\\DorneZa\\State\\trainingstate.txt"
+            "\DorneZa\State\trainingstate.txt"
 
         Try
             My.Computer.FileSystem.DeleteFile(path)
