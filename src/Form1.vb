@@ -511,7 +511,7 @@ skip:
                     sw.Write(intFinalPage.ToString & vbCrLf)
 
                     'Write the saveable reports to file
-                    For intLoop1 = 0 To ((TrainingMaterial.TrainingPages.Length) - 1)
+                    For intLoop1 = 0 To TrainingMaterial.TrainingPages.Length - 1
                         ' Only pages with report text are written, each starting with '#'. A
                         ' report containing a line break, such as an appended user comment, spills
                         ' onto following lines without '#', and the reader appends those to the
@@ -989,7 +989,7 @@ skip:
             strReportText = strReportDivider
 
             'Loop through training pages and pick up those with reports to include in the report
-            For intLoop1 = 0 To ((TrainingMaterial.TrainingPages.Length) - 1)
+            For intLoop1 = 0 To TrainingMaterial.TrainingPages.Length - 1
                 ' Only reports starting with '-' count as issues; the '-' is removed for display.
                 ' For example, "-Chair too low" becomes "Chair too low" and adds 1 to
                 ' intIssuesCount, while a report starting with '+' is left out.
